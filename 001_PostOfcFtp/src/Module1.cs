@@ -1,0 +1,331 @@
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Net;
+using System.Windows.Forms;
+
+namespace PostOfcFtp {
+    [StandardModule]
+    internal sealed class Module1 {
+    [STAThread]
+    public static void Main(string[] c) {
+        string mtempaccff;
+        int _round;
+        System.IO.StreamReader accountsReader;
+        System.IO.StreamReader depositsReader;
+
+        var arg = c[0];
+        updatelog("Program Initiated " + DateAndTime.Now.ToString("yyyyMMddHHmmss"));
+
+        var parts = arg.Split('-');
+        // Fewer than seven dash-separated fields ends the run silently after the start log line. A
+        // dash inside a path or password shifts every later field.
+        if (parts.Length < 7) return;
+
+        string Fcode;
+        var value = parts[0];
+        string Fkeyword;
+        string Faccountpath;
+
+        string _m1;
+        string FDepositpath;
+        string Fuid;
+        string Fpwd;
+        string xDate;
+
+          Fcode=value;
+          Fkeyword=parts[1];
+          Faccountpath=parts[2];
+          FDepositpath=parts[3];
+          Fuid=parts[4];
+          // Field 6 is the password and field 5 is the date, so the fields are not read in
+          // argument order.
+          Fpwd=parts[6];
+        xDate=parts[5];
+ 
+
+        var W = new process_sync.WebService();
+        W.UnsafeAuthenticatedConnectionSharing = true;
+
+            mtempaccff = "";
+            _m1 = "";
+            try
+            {
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Entered Try Program Accounts Data");
+
+                _round = 0;
+                accountsReader = new System.IO.StreamReader(Faccountpath);
+                // Each upload follows the same order: a "1" call with "A" opens it, "2" calls
+                // carry the batches, and a "3" call with "B" ends it. The server side may depend
+                // on this order.
+                _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,"A","1");
+                while (!accountsReader.EndOfStream)
+                {
+                    _round = checked(_round + 1);
+                    // Every line gets a leading space, so batch text always starts with a space. A
+                    // batch is sent once 5000 lines have been joined.
+                    mtempaccff = mtempaccff + " " + accountsReader.ReadLine();
+
+                    if (_round == 5000)
+                    {
+                        // Empty quoted literals become null. This also rewrites any doubled quote
+                        // inside a value.
+                        mtempaccff = mtempaccff.Replace("''", "null");
+
+                        // Removes the trailing joiner (10 characters, including its final space)
+                        // so the batch does not end with a dangling "union all".
+                        if (mtempaccff.EndsWith("union all "))
+                            mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+
+                        _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,mtempaccff,"2");
+                        mtempaccff = "";
+                        _round = 0;
+                        updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data ");
+                    }
+                }
+                // Sends the remainder batch. For example, 12,345 lines go out as 5000, 5000 and
+                // 2345. An empty file sends no "2" call, but the "1" and "3" calls are still made.
+                if (Operators.CompareString(mtempaccff, "", false) != 0)
+                {
+                    mtempaccff = mtempaccff.Replace("''", "null");
+                    if (mtempaccff.EndsWith("union all "))
+                        mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+
+                    _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,mtempaccff,"2");
+                    mtempaccff = "";
+                    updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data ");
+                }
+                // The reader is closed before the closing call, so the file is released even if
+                // that call throws.
+                accountsReader.Close();
+                    accountsReader.Dispose();
+
+                _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,"B","3");
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data Complete");
+
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data");
+                mtempaccff = "";
+                _round = 0;
+                depositsReader = new System.IO.StreamReader(FDepositpath);
+                // Deposits use "A1" and "B1" as the open and end markers instead of "A" and "B".
+                _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,"A1","1");
+                while (!depositsReader.EndOfStream)
+                {
+                    _round = checked(_round + 1);
+                    mtempaccff = mtempaccff + " " + depositsReader.ReadLine();
+
+                    if (_round == 5000)
+                    {
+                        mtempaccff = mtempaccff.Replace("''", "null");
+
+                        if (mtempaccff.EndsWith("union all "))
+                            mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+
+                        _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,mtempaccff,"2");
+                        mtempaccff = "";
+                        _round = 0;
+                        updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
+                    }
+                }
+                if (Operators.CompareString(mtempaccff, "", false) != 0)
+                {
+                    mtempaccff = mtempaccff.Replace("''", "null");
+                    if (mtempaccff.EndsWith("union all "))
+                        mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+
+                    _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,mtempaccff,"2");
+                    mtempaccff = "";
+                    updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
+                }
+                depositsReader.Close();
+                    depositsReader.Dispose();
+
+                _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,"B1","3");
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data Complete");
+            }
+            catch (Exception ex)
+            {
+                // Any exception ends both phases. A failure during accounts means deposits are
+                // never sent, and the collected service replies are replaced by the exception
+                // message.
+                _m1 = ex.Message;
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + "Entered Catch Program " + _m1);
+            }
+
+    }
+
+    private static string uploadfile(string f1, string f2, string fuid, string fpwd) {
+        string s;
+        s = "";
+        try {
+
+
+            // f1 is the local file and f2 is the remote name under the docs folder. The whole file
+            // is read into memory before sending.
+            var reqFTP2 = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + f2);
+            reqFTP2.Credentials = new NetworkCredential(fuid, fpwd);
+            reqFTP2.Method = WebRequestMethods.Ftp.UploadFile;
+            var fileContents = System.IO.File.ReadAllBytes(f1);
+            var requestStream = reqFTP2.GetRequestStream();
+            requestStream.Write(fileContents, 0, fileContents.Length);
+            requestStream.Close();
+            requestStream.Dispose();
+            s = f1 + " " + f2 + " Uploaded";
+        }
+        catch (Exception ex) {
+            s = ex.Message;
+        }
+
+        return s;
+    }
+
+    private static string DeleteFileOnServer(string f1, string fuid, string fpwd) {
+        string s;
+        s = "";
+        try {
+
+
+            var request = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + f1);
+            request.Credentials = new NetworkCredential(fuid, fpwd);
+            request.Method = WebRequestMethods.Ftp.DeleteFile;
+            // The delete takes effect only when the response is requested. Only WebException is
+            // caught, so other errors propagate to the caller.
+            var response = (FtpWebResponse)request.GetResponse();
+            response.Close();
+            s = f1 + "  Deleted ";
+        }
+        catch (WebException ex) {
+            s = ex.Message;
+        }
+
+        return s;
+    }
+
+    private static void DeleteOldFilesOnServer(string fuid, string fpwd) {
+        string s;
+        List<string> directories;
+        FtpWebResponse response;
+        FtpWebRequest request;
+        System.IO.StreamReader reader;
+        s = "";
+        try {
+
+
+            request = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs");
+            request.Credentials = new NetworkCredential(fuid, fpwd);
+            // Directory details return one line per entry, split here on the local newline.
+            request.Method = WebRequestMethods.Ftp.ListDirectoryDetails;
+            response = (FtpWebResponse)request.GetResponse();
+
+            // Read the response
+            directories = new List<string>();
+            reader = new System.IO.StreamReader(response.GetResponseStream());
+            try
+            {
+                string files1;
+                files1 = reader.ReadToEnd();
+
+                // Split the response by new line
+                directories = files1.Split(new[] { Environment.NewLine }, StringSplitOptions.RemoveEmptyEntries).ToList();
+            }
+            finally
+            {
+                if (reader != null)
+                    reader.Dispose();
+            }
+            response.Close();
+
+            foreach (string directory in directories)
+            {
+                // Split the directory details by space
+                bool value1;
+                string dirName;
+                int num;
+                int num1;
+                string[] result;
+                int j;
+                result = directory.Split(new[] { " " }, StringSplitOptions.RemoveEmptyEntries);
+                // Entries whose permission field does not start with "d" are treated as files.
+                // Only these are deleted; directories are left alone.
+                value1 = Operators.CompareString((result[0].Substring(0, 1)), "d", false) != 0;
+
+                if (value1 == true)
+                {
+                    dirName = string.Empty;
+                    // The name starts at field 8, as in a Unix-style listing line. Fields from
+                    // there on are rejoined so names containing spaces survive. Splitting on runs
+                    // of spaces still collapses double spaces in a name.
+                    num = 8;
+                    num1 = result.Length - 1;
+                    for (j = num; j <= num1; j++)
+                        dirName = string.Join(" ", dirName, result[j]);
+                    if (dirName.Length > 0)
+                        dirName = dirName.Substring(1);
+
+                    // The result of each delete is ignored, so one failed delete does not stop the
+                    // loop.
+                    DeleteFileOnServer(dirName, fuid, fpwd);
+
+                    s = "Delete Old Files " + dirName + "  Deleted ";
+                }
+            }
+        }
+        catch (WebException ex) {
+            s = ex.Message;
+        }
+    }
+
+    private static string CopyFileFromFtp(string fuid, string fpwd, string fuidt, string fpwdt) {
+        string s, username1fuid, password1fpwd;
+        var ftpServer = "ftp://yourftpserver.com";
+        var downloadFilePath = "/path/to/your/file.txt";
+        username1fuid = fuid;
+        password1fpwd = fpwd;
+
+        var localFilePath = @"C:\path\to\save\file.txt";
+        s = null;
+        try
+        {
+            var request = (FtpWebRequest)FtpWebRequest.Create(ftpServer + downloadFilePath);
+
+            request.Method = WebRequestMethods.Ftp.DownloadFile;
+            request.Credentials = new NetworkCredential(username1fuid, password1fpwd);
+
+            // Binary mode keeps the bytes unchanged. Passive mode has the client open the data
+            // connection.
+            request.UseBinary = true;
+            request.UsePassive = true;
+            request.KeepAlive = false;
+
+            using (var response = (FtpWebResponse)request.GetResponse())
+            {
+                using (var responseStream = response.GetResponseStream())
+                {
+                    using (var fileStream = new System.IO.FileStream(localFilePath, System.IO.FileMode.Create))
+                    {
+                        responseStream.CopyTo(fileStream);
+                    }
+                }
+            }
+        }
+        catch (Exception)
+        {
+        }
+
+        return s;
+    }
+
+    private static void updatelog(string s) {
+        // The log sits next to the executable and is opened and closed on every call, so entries
+        // survive a crash in between.
+        var logpath = (Application.StartupPath + @"\logftp.txt");
+        System.IO.StreamWriter f = System.IO.File.AppendText(logpath);
+
+        f.WriteLine(s);
+
+        f.Close();
+    }
+    }
+}
