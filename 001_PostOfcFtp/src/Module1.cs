@@ -4,6 +4,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.Net;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace PostOfcFtp {
@@ -70,9 +71,8 @@ namespace PostOfcFtp {
 
                     if (_round == 5000)
                     {
-                        // Empty quoted literals become null. This also rewrites any doubled quote
-                        // inside a value.
-                        mtempaccff = mtempaccff.Replace("''", "null");
+                        // Empty quoted literals become null. A doubled quote inside a value is kept.
+                        mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
 
                         // Removes the trailing joiner (10 characters, including its final space)
                         // so the batch does not end with a dangling "union all".
@@ -89,7 +89,7 @@ namespace PostOfcFtp {
                 // 2345. An empty file sends no "2" call, but the "1" and "3" calls are still made.
                 if (Operators.CompareString(mtempaccff, "", false) != 0)
                 {
-                    mtempaccff = mtempaccff.Replace("''", "null");
+                    mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
                     if (mtempaccff.EndsWith("union all "))
                         mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
 
@@ -118,7 +118,7 @@ namespace PostOfcFtp {
 
                     if (_round == 5000)
                     {
-                        mtempaccff = mtempaccff.Replace("''", "null");
+                        mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
 
                         if (mtempaccff.EndsWith("union all "))
                             mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
@@ -131,7 +131,7 @@ namespace PostOfcFtp {
                 }
                 if (Operators.CompareString(mtempaccff, "", false) != 0)
                 {
-                    mtempaccff = mtempaccff.Replace("''", "null");
+                    mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
                     if (mtempaccff.EndsWith("union all "))
                         mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
 
@@ -149,8 +149,9 @@ namespace PostOfcFtp {
             {
                 // Any exception ends both phases. A failure during accounts means deposits are
                 // never sent, and the collected service replies are replaced by the exception
-                // message.
+                // message, and the run exits with code 1.
                 _m1 = ex.Message;
+                Environment.ExitCode = 1;
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + "Entered Catch Program " + _m1);
             }
 
@@ -168,10 +169,11 @@ namespace PostOfcFtp {
             reqFTP2.Credentials = new NetworkCredential(fuid, fpwd);
             reqFTP2.Method = WebRequestMethods.Ftp.UploadFile;
             var fileContents = System.IO.File.ReadAllBytes(f1);
-            var requestStream = reqFTP2.GetRequestStream();
+            using (var requestStream = reqFTP2.GetRequestStream()) {
             requestStream.Write(fileContents, 0, fileContents.Length);
             requestStream.Close();
             requestStream.Dispose();
+            }
             s = f1 + " " + f2 + " Uploaded";
         }
         catch (Exception ex) {
@@ -310,8 +312,9 @@ namespace PostOfcFtp {
                 }
             }
         }
-        catch (Exception)
+        catch (Exception ex)
         {
+            s = ex.Message;
         }
 
         return s;

@@ -61,13 +61,13 @@ namespace PostOfcFtp.Tests {
         }
 
         [Fact]
-        public void SendsBatchesOf5000WithEmptyLiteralsNulledAndTrailingUnionAllCut() {
-            var lines = Enumerable.Range(1, 5001).Select(i => "select " + i + ", '' union all ").ToArray();
+        public void SendsBatchesOf5000WithEmptyLiteralsNulledEscapedQuotesKeptAndTrailingUnionAllCut() {
+            var lines = Enumerable.Range(1, 5001).Select(i => "select " + i + ", '', 'O''B' union all ").ToArray();
             var path = Write("big.txt", lines);
             Run("C2-kw-" + path + "-" + path + "-uid-20260101-pw");
 
-            var first = " " + string.Join(" ", lines.Take(5000)).Replace("''", "null");
-            var expected = new[] { first.Substring(0, first.Length - 10), " select 5001, null " };
+            var first = " " + string.Join(" ", lines.Take(5000)).Replace(", '',", ", null,");
+            var expected = new[] { first.Substring(0, first.Length - 10), " select 5001, null, 'O''B' " };
             Assert.Equal(expected, Stored("C2", "accounts"));
             Assert.Equal(expected, Stored("C2", "deposits"));
         }
