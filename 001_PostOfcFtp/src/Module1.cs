@@ -11,13 +11,13 @@ namespace PostOfcFtp {
     [StandardModule]
     internal sealed class Module1 {
     [STAThread]
-    public static void Main(string[] c) {
-        string mtempaccff;
-        int _round;
+    public static void Main(string[] args) {
+        string batch;
+        int lineCount;
         System.IO.StreamReader accountsReader;
         System.IO.StreamReader depositsReader;
 
-        var arg = c[0];
+        var arg = args[0];
         updatelog("Program Initiated " + DateAndTime.Now.ToString("yyyyMMddHHmmss"));
 
         var parts = arg.Split('-');
@@ -26,17 +26,16 @@ namespace PostOfcFtp {
         if (parts.Length < 7) return;
 
         string Fcode;
-        var value = parts[0];
         string Fkeyword;
         string Faccountpath;
 
-        string _m1;
+        string replies;
         string FDepositpath;
         string Fuid;
         string Fpwd;
         string xDate;
 
-          Fcode=value;
+          Fcode=parts[0];
           Fkeyword=parts[1];
           Faccountpath=parts[2];
           FDepositpath=parts[3];
@@ -47,54 +46,54 @@ namespace PostOfcFtp {
         xDate=parts[5];
  
 
-        var W = new process_sync.WebService();
-        W.UnsafeAuthenticatedConnectionSharing = true;
+        var service = new process_sync.WebService();
+        service.UnsafeAuthenticatedConnectionSharing = true;
 
-            mtempaccff = "";
-            _m1 = "";
+            batch = "";
+            replies = "";
             try
             {
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Entered Try Program Accounts Data");
 
-                _round = 0;
+                lineCount = 0;
                 accountsReader = new System.IO.StreamReader(Faccountpath);
                 // Each upload follows the same order: a "1" call with "A" opens it, "2" calls
                 // carry the batches, and a "3" call with "B" ends it. The server side may depend
                 // on this order.
-                _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,"A","1");
+                replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,"A","1");
                 while (!accountsReader.EndOfStream)
                 {
-                    _round = checked(_round + 1);
+                    lineCount = checked(lineCount + 1);
                     // Every line gets a leading space, so batch text always starts with a space. A
                     // batch is sent once 5000 lines have been joined.
-                    mtempaccff = mtempaccff + " " + accountsReader.ReadLine();
+                    batch = batch + " " + accountsReader.ReadLine();
 
-                    if (_round == 5000)
+                    if (lineCount == 5000)
                     {
                         // Empty quoted literals become null. A doubled quote inside a value is kept.
-                        mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
+                        batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
 
                         // Removes the trailing joiner (10 characters, including its final space)
                         // so the batch does not end with a dangling "union all".
-                        if (mtempaccff.EndsWith("union all "))
-                            mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+                        if (batch.EndsWith("union all "))
+                            batch = batch.Substring(0, checked(batch.Length - 10));
 
-                        _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,mtempaccff,"2");
-                        mtempaccff = "";
-                        _round = 0;
+                        replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,batch,"2");
+                        batch = "";
+                        lineCount = 0;
                         updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data ");
                     }
                 }
                 // Sends the remainder batch. For example, 12,345 lines go out as 5000, 5000 and
                 // 2345. An empty file sends no "2" call, but the "1" and "3" calls are still made.
-                if (Operators.CompareString(mtempaccff, "", false) != 0)
+                if (Operators.CompareString(batch, "", false) != 0)
                 {
-                    mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
-                    if (mtempaccff.EndsWith("union all "))
-                        mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+                    batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
+                    if (batch.EndsWith("union all "))
+                        batch = batch.Substring(0, checked(batch.Length - 10));
 
-                    _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,mtempaccff,"2");
-                    mtempaccff = "";
+                    replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,batch,"2");
+                    batch = "";
                     updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data ");
                 }
                 // The reader is closed before the closing call, so the file is released even if
@@ -102,47 +101,47 @@ namespace PostOfcFtp {
                 accountsReader.Close();
                     accountsReader.Dispose();
 
-                _m1 = _m1 + " " + W.UpdateAccountsDataHttp(Fcode,Fkeyword,"B","3");
+                replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,"B","3");
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data Complete");
 
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data");
-                mtempaccff = "";
-                _round = 0;
+                batch = "";
+                lineCount = 0;
                 depositsReader = new System.IO.StreamReader(FDepositpath);
                 // Deposits use "A1" and "B1" as the open and end markers instead of "A" and "B".
-                _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,"A1","1");
+                replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,"A1","1");
                 while (!depositsReader.EndOfStream)
                 {
-                    _round = checked(_round + 1);
-                    mtempaccff = mtempaccff + " " + depositsReader.ReadLine();
+                    lineCount = checked(lineCount + 1);
+                    batch = batch + " " + depositsReader.ReadLine();
 
-                    if (_round == 5000)
+                    if (lineCount == 5000)
                     {
-                        mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
+                        batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
 
-                        if (mtempaccff.EndsWith("union all "))
-                            mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+                        if (batch.EndsWith("union all "))
+                            batch = batch.Substring(0, checked(batch.Length - 10));
 
-                        _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,mtempaccff,"2");
-                        mtempaccff = "";
-                        _round = 0;
+                        replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,batch,"2");
+                        batch = "";
+                        lineCount = 0;
                         updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
                     }
                 }
-                if (Operators.CompareString(mtempaccff, "", false) != 0)
+                if (Operators.CompareString(batch, "", false) != 0)
                 {
-                    mtempaccff = Regex.Replace(mtempaccff, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
-                    if (mtempaccff.EndsWith("union all "))
-                        mtempaccff = mtempaccff.Substring(0, checked(mtempaccff.Length - 10));
+                    batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
+                    if (batch.EndsWith("union all "))
+                        batch = batch.Substring(0, checked(batch.Length - 10));
 
-                    _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,mtempaccff,"2");
-                    mtempaccff = "";
+                    replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,batch,"2");
+                    batch = "";
                     updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
                 }
                 depositsReader.Close();
                     depositsReader.Dispose();
 
-                _m1 = _m1 + " " + W.UpdateDepositssDataHttp(Fcode,Fkeyword,"B1","3");
+                replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,"B1","3");
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data Complete");
             }
             catch (Exception ex)
@@ -150,9 +149,9 @@ namespace PostOfcFtp {
                 // Any exception ends both phases. A failure during accounts means deposits are
                 // never sent, and the collected service replies are replaced by the exception
                 // message, and the run exits with code 1.
-                _m1 = ex.Message;
+                replies = ex.Message;
                 Environment.ExitCode = 1;
-                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + "Entered Catch Program " + _m1);
+                updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + "Entered Catch Program " + replies);
             }
 
     }
