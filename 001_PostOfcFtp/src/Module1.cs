@@ -1,5 +1,4 @@
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -8,8 +7,7 @@ using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace PostOfcFtp {
-    [StandardModule]
-    internal sealed class Module1 {
+    internal static class Module1 {
     [STAThread]
     public static void Main(string[] args) {
         string batch;
@@ -35,16 +33,16 @@ namespace PostOfcFtp {
         string Fpwd;
         string xDate;
 
-          Fcode=parts[0];
-          Fkeyword=parts[1];
-          Faccountpath=parts[2];
-          FDepositpath=parts[3];
-          Fuid=parts[4];
-          // Field 6 is the password and field 5 is the date, so the fields are not read in
-          // argument order.
-          Fpwd=parts[6];
+        Fcode=parts[0];
+        Fkeyword=parts[1];
+        Faccountpath=parts[2];
+        FDepositpath=parts[3];
+        Fuid=parts[4];
+        // Field 6 is the password and field 5 is the date, so the fields are not read in
+        // argument order.
+        Fpwd=parts[6];
         xDate=parts[5];
- 
+
 
         var service = new process_sync.WebService();
         service.UnsafeAuthenticatedConnectionSharing = true;
@@ -63,7 +61,7 @@ namespace PostOfcFtp {
                 replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,"A","1");
                 while (!accountsReader.EndOfStream)
                 {
-                    lineCount = checked(lineCount + 1);
+                    lineCount++;
                     // Every line gets a leading space, so batch text always starts with a space. A
                     // batch is sent once 5000 lines have been joined.
                     batch = batch + " " + accountsReader.ReadLine();
@@ -76,7 +74,7 @@ namespace PostOfcFtp {
                         // Removes the trailing joiner (10 characters, including its final space)
                         // so the batch does not end with a dangling "union all".
                         if (batch.EndsWith("union all "))
-                            batch = batch.Substring(0, checked(batch.Length - 10));
+                            batch = batch.Substring(0, batch.Length - 10);
 
                         replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,batch,"2");
                         batch = "";
@@ -86,11 +84,11 @@ namespace PostOfcFtp {
                 }
                 // Sends the remainder batch. For example, 12,345 lines go out as 5000, 5000 and
                 // 2345. An empty file sends no "2" call, but the "1" and "3" calls are still made.
-                if (Operators.CompareString(batch, "", false) != 0)
+                if (batch != "")
                 {
                     batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
                     if (batch.EndsWith("union all "))
-                        batch = batch.Substring(0, checked(batch.Length - 10));
+                        batch = batch.Substring(0, batch.Length - 10);
 
                     replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,batch,"2");
                     batch = "";
@@ -99,7 +97,7 @@ namespace PostOfcFtp {
                 // The reader is closed before the closing call, so the file is released even if
                 // that call throws.
                 accountsReader.Close();
-                    accountsReader.Dispose();
+                accountsReader.Dispose();
 
                 replies = replies + " " + service.UpdateAccountsDataHttp(Fcode,Fkeyword,"B","3");
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Accounts Data Complete");
@@ -112,7 +110,7 @@ namespace PostOfcFtp {
                 replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,"A1","1");
                 while (!depositsReader.EndOfStream)
                 {
-                    lineCount = checked(lineCount + 1);
+                    lineCount++;
                     batch = batch + " " + depositsReader.ReadLine();
 
                     if (lineCount == 5000)
@@ -120,7 +118,7 @@ namespace PostOfcFtp {
                         batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
 
                         if (batch.EndsWith("union all "))
-                            batch = batch.Substring(0, checked(batch.Length - 10));
+                            batch = batch.Substring(0, batch.Length - 10);
 
                         replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,batch,"2");
                         batch = "";
@@ -128,18 +126,18 @@ namespace PostOfcFtp {
                         updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
                     }
                 }
-                if (Operators.CompareString(batch, "", false) != 0)
+                if (batch != "")
                 {
                     batch = Regex.Replace(batch, "'(?:[^']|'')*'", m => m.Value == "''" ? "null" : m.Value);
                     if (batch.EndsWith("union all "))
-                        batch = batch.Substring(0, checked(batch.Length - 10));
+                        batch = batch.Substring(0, batch.Length - 10);
 
                     replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,batch,"2");
                     batch = "";
                     updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data ");
                 }
                 depositsReader.Close();
-                    depositsReader.Dispose();
+                depositsReader.Dispose();
 
                 replies = replies + " " + service.UpdateDepositssDataHttp(Fcode,Fkeyword,"B1","3");
                 updatelog(DateAndTime.Now.ToString("yyyyMMddHHmmss") + " Deposits Data Complete");
@@ -250,7 +248,7 @@ namespace PostOfcFtp {
                 result = directory.Split(new[] { " " }, StringSplitOptions.RemoveEmptyEntries);
                 // Entries whose permission field does not start with "d" are treated as files.
                 // Only these are deleted; directories are left alone.
-                value1 = Operators.CompareString((result[0].Substring(0, 1)), "d", false) != 0;
+                value1 = result[0].Substring(0, 1) != "d";
 
                 if (value1 == true)
                 {
