@@ -154,24 +154,24 @@ namespace PostOfcFtp {
 
     }
 
-    private static string uploadfile(string f1, string f2, string fuid, string fpwd) {
+    private static string uploadfile(string localPath, string remoteName, string fuid, string fpwd) {
         string s;
         s = "";
         try {
 
 
-            // f1 is the local file and f2 is the remote name under the docs folder. The whole file
+            // remoteName is the name under the docs folder. The whole file at localPath
             // is read into memory before sending.
-            var reqFTP2 = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + f2);
-            reqFTP2.Credentials = new NetworkCredential(fuid, fpwd);
-            reqFTP2.Method = WebRequestMethods.Ftp.UploadFile;
-            var fileContents = System.IO.File.ReadAllBytes(f1);
-            using (var requestStream = reqFTP2.GetRequestStream()) {
+            var request = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + remoteName);
+            request.Credentials = new NetworkCredential(fuid, fpwd);
+            request.Method = WebRequestMethods.Ftp.UploadFile;
+            var fileContents = System.IO.File.ReadAllBytes(localPath);
+            using (var requestStream = request.GetRequestStream()) {
             requestStream.Write(fileContents, 0, fileContents.Length);
             requestStream.Close();
             requestStream.Dispose();
             }
-            s = f1 + " " + f2 + " Uploaded";
+            s = localPath + " " + remoteName + " Uploaded";
         }
         catch (Exception ex) {
             s = ex.Message;
@@ -180,20 +180,20 @@ namespace PostOfcFtp {
         return s;
     }
 
-    private static string DeleteFileOnServer(string f1, string fuid, string fpwd) {
+    private static string DeleteFileOnServer(string fileName, string fuid, string fpwd) {
         string s;
         s = "";
         try {
 
 
-            var request = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + f1);
+            var request = (FtpWebRequest)FtpWebRequest.Create("ftp://telreria.com/po.telreria.com/docs/" + fileName);
             request.Credentials = new NetworkCredential(fuid, fpwd);
             request.Method = WebRequestMethods.Ftp.DeleteFile;
             // The delete takes effect only when the response is requested. Only WebException is
             // caught, so other errors propagate to the caller.
             var response = (FtpWebResponse)request.GetResponse();
             response.Close();
-            s = f1 + "  Deleted ";
+            s = fileName + "  Deleted ";
         }
         catch (WebException ex) {
             s = ex.Message;
@@ -239,35 +239,31 @@ namespace PostOfcFtp {
             foreach (string directory in directories)
             {
                 // Split the directory details by space
-                bool value1;
-                string dirName;
-                int num;
-                int num1;
+                bool isFile;
+                string fileName;
                 string[] result;
                 int j;
                 result = directory.Split(new[] { " " }, StringSplitOptions.RemoveEmptyEntries);
                 // Entries whose permission field does not start with "d" are treated as files.
                 // Only these are deleted; directories are left alone.
-                value1 = result[0].Substring(0, 1) != "d";
+                isFile = result[0].Substring(0, 1) != "d";
 
-                if (value1 == true)
+                if (isFile)
                 {
-                    dirName = string.Empty;
+                    fileName = string.Empty;
                     // The name starts at field 8, as in a Unix-style listing line. Fields from
                     // there on are rejoined so names containing spaces survive. Splitting on runs
                     // of spaces still collapses double spaces in a name.
-                    num = 8;
-                    num1 = result.Length - 1;
-                    for (j = num; j <= num1; j++)
-                        dirName = string.Join(" ", dirName, result[j]);
-                    if (dirName.Length > 0)
-                        dirName = dirName.Substring(1);
+                    for (j = 8; j <= result.Length - 1; j++)
+                        fileName = string.Join(" ", fileName, result[j]);
+                    if (fileName.Length > 0)
+                        fileName = fileName.Substring(1);
 
                     // The result of each delete is ignored, so one failed delete does not stop the
                     // loop.
-                    DeleteFileOnServer(dirName, fuid, fpwd);
+                    DeleteFileOnServer(fileName, fuid, fpwd);
 
-                    s = "Delete Old Files " + dirName + "  Deleted ";
+                    s = "Delete Old Files " + fileName + "  Deleted ";
                 }
             }
         }
@@ -277,11 +273,9 @@ namespace PostOfcFtp {
     }
 
     private static string CopyFileFromFtp(string fuid, string fpwd, string fuidt, string fpwdt) {
-        string s, username1fuid, password1fpwd;
+        string s;
         var ftpServer = "ftp://yourftpserver.com";
         var downloadFilePath = "/path/to/your/file.txt";
-        username1fuid = fuid;
-        password1fpwd = fpwd;
 
         var localFilePath = @"C:\path\to\save\file.txt";
         s = null;
@@ -290,7 +284,7 @@ namespace PostOfcFtp {
             var request = (FtpWebRequest)FtpWebRequest.Create(ftpServer + downloadFilePath);
 
             request.Method = WebRequestMethods.Ftp.DownloadFile;
-            request.Credentials = new NetworkCredential(username1fuid, password1fpwd);
+            request.Credentials = new NetworkCredential(fuid, fpwd);
 
             // Binary mode keeps the bytes unchanged. Passive mode has the client open the data
             // connection.
